@@ -8,6 +8,9 @@ Imports JK_Bibliotekax_4.Module_JK_Tabele
 Public Class Form_Wybor_Dokumentu
 
     Private Sub Form_Wybor_Dokumentu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        ' Load runs again each time the main window shows this dialog anew; what the first Load set up
+        ' stays as it is.
+        If Not _load Then Exit Sub
         SS_Dolny.Visible = True
         SS_Gorny.Visible = True
         TSMI_Konfiguracja.Visible = False
@@ -122,7 +125,7 @@ Public Class Form_Wybor_Dokumentu
             ' either result.
             Zapytanie = "SrZ_SrZId as TrN_TrNID, SrZ_NumerPelny as TrN_NumerPelny, SrZ_DataDok as TrN_DataWys, SrZ_PodNazwa1 as TrN_PodNazwa1, SrZ_PodMiasto as TrN_PodMiasto, SrZ_WartoscNettoDoFA as TrN_RazemNettoWal, SrZ_WartoscBruttoDoFA as TrN_RazemBruttoWal, SrZ_Waluta as TrN_Waluta, CDN.Magazyny.Mag_Symbol"
             Polaczenie = "CDN.SrsZlecenia INNER JOIN CDN.Magazyny ON CDN.SrsZlecenia.SrZ_MagId = CDN.Magazyny.Mag_MagId"
-            WynikInni = Tabela_Select(Zapytanie, Polaczenie, "TrN_MagZrdId=" & ComboBox_Magazyn.SelectedValue, "trn_trnid", False, 0)
+            WynikInni = Tabela_Select(Zapytanie, Polaczenie, "SrZ_MagId=" & ComboBox_Magazyn.SelectedValue, "trn_trnid", False, 0)
             DGV_Dokument.DataSource = WynikInni
         End If
 
@@ -150,8 +153,10 @@ Public Class Form_Wybor_Dokumentu
     Private Typ_dokumentu As Integer = 0
     Private Sub Button_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_OK.Click
         ' The OK button is enabled only while a line is selected, so SelectedRows(0) exists here.
-        ' For service orders the ID can come from SrsCzynnosci or SrsCzesci.
-        My.Forms.Form_Zalaczniki.Form_Wybor_Dokumentu_DokID = DGV_Pozycje.SelectedRows(0).Cells("Pozycje_ID").Value
+        ' For service orders the ID can come from SrsCzynnosci (Lp "T ...") or SrsCzesci (Lp "U ..."),
+        ' so it is handed on as the command line gives it: SRS_T,<id> or SRS_C,<id>.
+        Dim Pozycja As DataGridViewRow = DGV_Pozycje.SelectedRows(0)
+        My.Forms.Form_Zalaczniki.Form_Wybor_Dokumentu_DokID = IIf(Typ_dokumentu <> -1, "", IIf(Pozycja.Cells("Pozycje_LP").Value.ToString.StartsWith("T"), "SRS_T,", "SRS_C,")) & Pozycja.Cells("Pozycje_ID").Value
         Me.DialogResult = DialogResult.OK
     End Sub
 
@@ -174,26 +179,28 @@ Public Class Form_Wybor_Dokumentu
             DGV_Pozycje.Columns.Clear()
             DGV_Pozycje.AutoGenerateColumns = False
 
+            Dim Pozycje As DataTable
             If Typ_dokumentu <> -1 Then
-                DGV_Pozycje.DataSource = Tabela_Select("*", "cdn.traelem", "TrE_TrNId=" & DGV_Dokument.SelectedRows(0).Cells("Dokumenty_ID").Value, "tre_lp", False, 0)
+                Pozycje = Tabela_Select("*", "cdn.traelem", "TrE_TrNId=" & DGV_Dokument.SelectedRows(0).Cells("Dokumenty_ID").Value, "tre_lp", False, 0)
             Else
                 Dim _zapytanie As String = ""
                 ' Both halves of the UNION ALL must return the same column names and order. The
                 ' aliases match the DataPropertyName values set below. Lp becomes text with a
-                ' prefix.
-                _zapytanie += " select SrY_SrYId as TrE_TrEID, 'U ' + cast(SrY_Lp as nvarchar(max)) as Tre_lp, SrY_TwrKod as Tre_twrkod, SrY_TwrNazwa as tre_twrnazwa, SrY_IloscJM as Tre_iloscjm, SrY_JM as TrE_Jm from CDN.SrsCzynnosci where SrY_SrZId = " & DGV_Dokument.SelectedRows(0).Cells("Dokumenty_ID").Value
+                ' prefix: T for activities, U for parts, as the main window's own query labels them.
+                _zapytanie += " select SrY_SrYId as TrE_TrEID, 'T ' + cast(SrY_Lp as nvarchar(max)) as Tre_lp, SrY_TwrKod as Tre_twrkod, SrY_TwrNazwa as tre_twrnazwa, SrY_IloscJM as Tre_iloscjm, SrY_JM as TrE_Jm from CDN.SrsCzynnosci where SrY_SrZId = " & DGV_Dokument.SelectedRows(0).Cells("Dokumenty_ID").Value
                 _zapytanie += " union all "
                 _zapytanie += " select SrC_SrCId as TrE_TrEID, 'U ' + cast(SrC_Lp as nvarchar(max)) as Tre_lp, SrC_TwrKod as Tre_twrkod, SrC_TwrNazwa as tre_twrnazwa, SrC_IloscJM as Tre_iloscjm, SrC_JM as TrE_Jm from CDN.SrsCzesci where SrC_SrZId = " & DGV_Dokument.SelectedRows(0).Cells("Dokumenty_ID").Value
-                DGV_Pozycje.DataSource = Tabela_WykonajPolecenie_ExecuteReader(_zapytanie, False, 0)
+                Pozycje = Tabela_WykonajPolecenie_ExecuteReader(_zapytanie, False, 0)
             End If
 
-            ' Columns are added after the DataSource is set and bind through DataPropertyName.
+            ' Columns are added before the DataSource is set and bind through DataPropertyName.
             DGV_Pozycje.Columns.Add("Pozycje_ID", "Pozycje_ID") : DGV_Pozycje.Columns("Pozycje_ID").DataPropertyName = "TrE_TrEID" : DGV_Pozycje.Columns("Pozycje_ID").Visible = False
             DGV_Pozycje.Columns.Add("Pozycje_LP", "Lp") : DGV_Pozycje.Columns("Pozycje_LP").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight : DGV_Pozycje.Columns("Pozycje_LP").AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells : DGV_Pozycje.Columns("Pozycje_LP").DataPropertyName = "Tre_lp"
             DGV_Pozycje.Columns.Add("Pozycje_Kod", "Kod") : DGV_Pozycje.Columns("Pozycje_Kod").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft : DGV_Pozycje.Columns("Pozycje_Kod").AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells : DGV_Pozycje.Columns("Pozycje_Kod").DataPropertyName = "Tre_twrkod"
             DGV_Pozycje.Columns.Add("Pozycje_Nazwa", "Nazwa") : DGV_Pozycje.Columns("Pozycje_Nazwa").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft : DGV_Pozycje.Columns("Pozycje_Nazwa").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill : DGV_Pozycje.Columns("Pozycje_Nazwa").DataPropertyName = "tre_twrnazwa"
             DGV_Pozycje.Columns.Add("Pozycje_Ilosc", "Ilość") : DGV_Pozycje.Columns("Pozycje_Ilosc").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight : DGV_Pozycje.Columns("Pozycje_Ilosc").AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells : DGV_Pozycje.Columns("Pozycje_Ilosc").DataPropertyName = "Tre_iloscjm"
             DGV_Pozycje.Columns.Add("Pozycje_JM", "JM") : DGV_Pozycje.Columns("Pozycje_JM").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight : DGV_Pozycje.Columns("Pozycje_JM").AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells : DGV_Pozycje.Columns("Pozycje_JM").DataPropertyName = "TrE_Jm"
+            DGV_Pozycje.DataSource = Pozycje
 
         Else
             DGV_Pozycje.DataSource = Nothing

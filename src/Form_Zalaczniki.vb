@@ -10,7 +10,7 @@ Imports JK_Bibliotekax_4.JK_Struktury
 Public Class Form_Zalaczniki
 
     Private _czy_sa_param As Boolean = True
-    Public Form_Wybor_Dokumentu_DokID As Integer = 0
+    Public Form_Wybor_Dokumentu_DokID As String = ""
     Public Parameters As String
     Public Kod_Atrybutu As String
     Private Sub Button_Atrybut_Usun1_Click(sender As System.Object, e As System.EventArgs) Handles Button_Atrybut_Usun1.Click
@@ -133,19 +133,20 @@ Public Class Form_Zalaczniki
                 Case "SRS_T"
                     select_SQL = "TrA_DokId = " & CInt(Parameters.Split(",")(1)) & " and TrA_DeAId = " & DeAId & " and TrA_DokTyp = 902 "
                 Case Else
-                    select_SQL = "TrA_TrEId = " & CInt(Parameters.Split(",")(1)) & " and TrA_DeAId = " & DeAId
+                    select_SQL = "TrA_TrEId = " & CInt(Parameters.Split(",")(0)) & " and TrA_DeAId = " & DeAId
             End Select
 
             Dim sql As String = ""
             If CType(Me.Label_Atrybut1.Tag, Boolean) Then
                 If Not Label_Atrybut_Wartosc1.Text.Trim = "" Then
-                    sql = sql & vbCrLf & "UPDATE CDN.TraElem SET TrA_Wartosc = N'" & Label_Atrybut_Wartosc1.Text.Trim.Replace("'", "''") & "' WHERE " & select_SQL
+                    sql = sql & vbCrLf & "UPDATE CDN.TraElemAtr SET TrA_Wartosc = N'" & Label_Atrybut_Wartosc1.Text.Trim.Replace("'", "''") & "' WHERE " & select_SQL
                 Else
-                    oo()
+                    oo(DeAId)
                 End If
             ElseIf (Not Label_Atrybut_Wartosc1.Text.Trim = "") And Label_Atrybut1.Text = Kod_Atrybutu Then
-                oo()
+                oo(DeAId)
             End If
+            If sql <> "" Then Tabela_WykonajPolecenie_ExecuteReader(sql, False, 0)
 
             If _czy_sa_param Then
                 End
@@ -179,7 +180,7 @@ Public Class Form_Zalaczniki
         Dim tablesql As String = ""
         Dim wheresql As String = ""
         Select Case Parameters.Split(",")(0)
-            Case "SRS"
+            Case "SRS_C", "SRS_T"
                 selectsql = "TrA_Kod,CDN.SrsZlecenia.SrZ_Bufor AS Bufor, CDN.SrsZlecenia.SrZ_NumerPelny AS NumerPelny, elem.Tre_twrkod AS TwrKod, elem.tre_twrnazwa AS TwrNazwa,  CDN.TraElemAtr.TrA_Wartosc AS Atr_Wartosc, CDN.TraElemAtr.TrA_Kod AS Atr_Kod "
                 tablesql = " CDN.SrsZlecenia INNER JOIN "
                 tablesql = tablesql & " (SELECT     SrY_SrYId AS TrE_TrEID, 'T ' + CAST(SrY_Lp AS nvarchar(MAX)) AS Tre_lp, SrY_TwrKod AS Tre_twrkod, SrY_TwrNazwa AS tre_twrnazwa, " &
@@ -216,6 +217,8 @@ Public Class Form_Zalaczniki
             dt_da = dt_da.Select("(TrA_Kod = '" & Kod_Atrybutu.Replace("'", "''") & "')").CopyToDataTable
         Else
             dt_da = dt_da.Clone
+            ' Pozycja bez załącznika: jeden pusty wiersz, żeby pole 1 otworzyło się puste.
+            Dim pusty As DataRow = dt_da.NewRow : pusty("Atr_Kod") = "" : pusty("Atr_Wartosc") = "" : dt_da.Rows.Add(pusty)
         End If
 
         Label_Atrybut1.Text = ""
@@ -268,8 +271,8 @@ Public Class Form_Zalaczniki
         For i = 0 To JK_MIN(dt_da.Rows.Count - 1, 5)
             Select Case i
                 Case 0
-                    Label_Atrybut1.Text = dt_da.Rows(0).Item("Atr_Kod")
-                    Label_Atrybut_Wartosc1.Text = dt_da.Rows(0).Item("Atr_Wartosc")
+                    Label_Atrybut1.Text = dt_da.Rows(i).Item("Atr_Kod")
+                    Label_Atrybut_Wartosc1.Text = dt_da.Rows(i).Item("Atr_Wartosc")
                     Button_Atrybut1.Enabled = Label_Atrybut1.Text = Kod_Atrybutu Or Label_Atrybut1.Text = ""
                     Button_Atrybut_Usun1.Enabled = Label_Atrybut1.Text = Kod_Atrybutu
                     Button_Atrybut_Pokaz1.Enabled = Label_Atrybut1.Text = Kod_Atrybutu
@@ -277,8 +280,8 @@ Public Class Form_Zalaczniki
                     Label_Atrybut_Wartosc1.Enabled = Label_Atrybut1.Text = Kod_Atrybutu Or Label_Atrybut1.Text = ""
                     Label_Atrybut1.Enabled = Label_Atrybut1.Text = Kod_Atrybutu Or Label_Atrybut1.Text = ""
                 Case 1
-                    Label_Atrybut2.Text = dt_da.Rows(0).Item("Atr_Kod")
-                    Label_Atrybut_Wartosc2.Text = dt_da.Rows(0).Item("Atr_Wartosc")
+                    Label_Atrybut2.Text = dt_da.Rows(i).Item("Atr_Kod")
+                    Label_Atrybut_Wartosc2.Text = dt_da.Rows(i).Item("Atr_Wartosc")
                     Button_Atrybut2.Enabled = Label_Atrybut2.Text = Kod_Atrybutu Or Label_Atrybut2.Text = ""
                     Button_Atrybut_Usun2.Enabled = Label_Atrybut2.Text = Kod_Atrybutu
                     Button_Atrybut_Pokaz2.Enabled = Label_Atrybut2.Text = Kod_Atrybutu
@@ -286,8 +289,8 @@ Public Class Form_Zalaczniki
                     Label_Atrybut_Wartosc2.Enabled = Label_Atrybut2.Text = Kod_Atrybutu Or Label_Atrybut2.Text = ""
                     Label_Atrybut2.Enabled = Label_Atrybut2.Text = Kod_Atrybutu Or Label_Atrybut2.Text = ""
                 Case 2
-                    Label_Atrybut3.Text = dt_da.Rows(0).Item("Atr_Kod")
-                    Label_Atrybut_Wartosc3.Text = dt_da.Rows(0).Item("Atr_Wartosc")
+                    Label_Atrybut3.Text = dt_da.Rows(i).Item("Atr_Kod")
+                    Label_Atrybut_Wartosc3.Text = dt_da.Rows(i).Item("Atr_Wartosc")
                     Button_Atrybut3.Enabled = Label_Atrybut3.Text = Kod_Atrybutu Or Label_Atrybut3.Text = ""
                     Button_Atrybut_Usun3.Enabled = Label_Atrybut3.Text = Kod_Atrybutu
                     Button_Atrybut_Pokaz3.Enabled = Label_Atrybut3.Text = Kod_Atrybutu
@@ -295,8 +298,8 @@ Public Class Form_Zalaczniki
                     Label_Atrybut_Wartosc3.Enabled = Label_Atrybut3.Text = Kod_Atrybutu Or Label_Atrybut3.Text = ""
                     Label_Atrybut3.Enabled = Label_Atrybut3.Text = Kod_Atrybutu Or Label_Atrybut3.Text = ""
                 Case 3
-                    Label_Atrybut4.Text = dt_da.Rows(0).Item("Atr_Kod")
-                    Label_Atrybut_Wartosc4.Text = dt_da.Rows(0).Item("Atr_Wartosc")
+                    Label_Atrybut4.Text = dt_da.Rows(i).Item("Atr_Kod")
+                    Label_Atrybut_Wartosc4.Text = dt_da.Rows(i).Item("Atr_Wartosc")
                     Button_Atrybut4.Enabled = Label_Atrybut4.Text = Kod_Atrybutu Or Label_Atrybut4.Text = ""
                     Button_Atrybut_Usun4.Enabled = Label_Atrybut4.Text = Kod_Atrybutu
                     Button_Atrybut_Pokaz4.Enabled = Label_Atrybut4.Text = Kod_Atrybutu
@@ -304,8 +307,8 @@ Public Class Form_Zalaczniki
                     Label_Atrybut_Wartosc4.Enabled = Label_Atrybut4.Text = Kod_Atrybutu Or Label_Atrybut4.Text = ""
                     Label_Atrybut4.Enabled = Label_Atrybut4.Text = Kod_Atrybutu Or Label_Atrybut4.Text = ""
                 Case 4
-                    Label_Atrybut5.Text = dt_da.Rows(0).Item("Atr_Kod")
-                    Label_Atrybut_Wartosc5.Text = dt_da.Rows(0).Item("Atr_Wartosc")
+                    Label_Atrybut5.Text = dt_da.Rows(i).Item("Atr_Kod")
+                    Label_Atrybut_Wartosc5.Text = dt_da.Rows(i).Item("Atr_Wartosc")
                     Button_Atrybut5.Enabled = Label_Atrybut5.Text = Kod_Atrybutu Or Label_Atrybut5.Text = ""
                     Button_Atrybut_Usun5.Enabled = Label_Atrybut5.Text = Kod_Atrybutu
                     Button_Atrybut_Pokaz5.Enabled = Label_Atrybut5.Text = Kod_Atrybutu
@@ -321,6 +324,7 @@ Public Class Form_Zalaczniki
         If _czy_sa_param Then
             End
         Else
+            e.Cancel = True
             Wywolaj_Dokument()
         End If
     End Sub
@@ -369,6 +373,28 @@ Public Class Form_Zalaczniki
             End
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Usuwa wiersz załącznika pozycji z CDN.TraElemAtr, gdy istniejący załącznik wyczyszczono
+    ''' (Label_Atrybut1.Tag = True), albo dopisuje wiersz z nowo wybranym załącznikiem.
+    ''' </summary>
+    Private Sub oo(DeAId As Integer)
+        Dim Id As Integer = CInt(Parameters.Split(",").Last)
+        Dim DokTyp As Integer = 0
+        Select Case Parameters.Split(",")(0)
+            Case "SRS_C" : DokTyp = 901
+            Case "SRS_T" : DokTyp = 902
+        End Select
+        If CType(Label_Atrybut1.Tag, Boolean) And DokTyp = 0 Then
+            Tabela_WykonajPolecenie_ExecuteReader("DELETE FROM CDN.TraElemAtr WHERE TrA_TrEId = @p0 AND TrA_DeAId = @p1", False, 0, Id, DeAId)
+        ElseIf CType(Label_Atrybut1.Tag, Boolean) Then
+            Tabela_WykonajPolecenie_ExecuteReader("DELETE FROM CDN.TraElemAtr WHERE TrA_DokId = @p0 AND TrA_DeAId = @p1 AND TrA_DokTyp = @p2", False, 0, Id, DeAId, DokTyp)
+        ElseIf DokTyp = 0 Then
+            Tabela_WykonajPolecenie_ExecuteReader("INSERT INTO CDN.TraElemAtr (TrA_TrEId, TrA_DeAId, TrA_Kod, TrA_Wartosc) VALUES (@p0, @p1, @p2, @p3)", False, 0, Id, DeAId, Kod_Atrybutu, Label_Atrybut_Wartosc1.Text.Trim)
+        Else
+            Tabela_WykonajPolecenie_ExecuteReader("INSERT INTO CDN.TraElemAtr (TrA_DokId, TrA_DokTyp, TrA_DeAId, TrA_Kod, TrA_Wartosc) VALUES (@p0, @p1, @p2, @p3, @p4)", False, 0, Id, DokTyp, DeAId, Kod_Atrybutu, Label_Atrybut_Wartosc1.Text.Trim)
+        End If
     End Sub
 
     Private Sub Button_Atrybut_Pokaz1_Click(sender As System.Object, e As System.EventArgs) Handles Button_Atrybut_Pokaz1.Click
