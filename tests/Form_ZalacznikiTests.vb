@@ -81,4 +81,91 @@ Public Class Form_ZalacznikiTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Zapisz_w_wersji_demonstracyjnej_odmawia()
+        NaWatku(Sub()
+                    Dim f = Okno_Glowne("1")
+                    f.Button_Atrybut_Usun1.PerformClick()
+                    f.Button_Zapisz.PerformClick()
+                    Assert.Equal({"Funkcja niedostępna w wersji demonstracyjnej."}, Komunikaty)
+                End Sub)
+        Assert.Single(Zalaczniki("TrA_TrEId = 1"))
+    End Sub
+
+    ' Zapisz, za sprawdzeniem licencji: okno otwarte z wyboru dokumentu, który po zapisie wraca;
+    ' wtedy wybiera pozycję z wiersza 1, która ma inny atrybut, więc zawsze się otwiera.
+    Private Sub Zapisz(Typ As Integer, Dokument As Integer, Pozycja As Integer, Zmiana As Action(Of Form_Zalaczniki))
+        Module_JK_Licencja._Czy_Wersja_Demo = False
+        Wybory = 0
+        Przy_Wyborze = Sub(w) Wybierz(Typ, Dokument, If(Wybory = 1, Pozycja, 1))(w)
+        NaWatku(Sub()
+                    Dim f = Okno_Glowne("")
+                    Zmiana(f)
+                    f.Button_Zapisz.PerformClick()
+                    Assert.Equal(2, Wybory)
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Zapisz_zmienia_dopisuje_i_usuwa_zalacznik_pozycji()
+        Zapisz(2, 0, 0, Sub(f) f.Label_Atrybut_Wartosc1.Text = "/srv/zalaczniki/nowy.pdf")
+        Assert.Equal({"/srv/zalaczniki/nowy.pdf"}, Zalaczniki("TrA_TrEId = 1"))
+        Zapisz(2, 0, 1, Sub(f)
+                            f.Label_Atrybut1.Text = "ZALACZNIK"
+                            f.Label_Atrybut_Wartosc1.Text = "/srv/zalaczniki/wtyk.pdf"
+                        End Sub)
+        Assert.Equal({"/srv/zalaczniki/wtyk.pdf"}, Zalaczniki("TrA_TrEId = 2"))
+        Zapisz(2, 0, 0, Sub(f) f.Button_Atrybut_Usun1.PerformClick())
+        Assert.Empty(Zalaczniki("TrA_TrEId = 1"))
+        Assert.Equal(5, Sql("SELECT * FROM cdn.TraElemAtr").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Zapisz_dla_pozycji_zlecenia_serwisowego()
+        Zapisz(9, 0, 1, Sub(f)
+                            f.Label_Atrybut1.Text = "ZALACZNIK"
+                            f.Label_Atrybut_Wartosc1.Text = "/srv/zalaczniki/filtr.pdf"
+                        End Sub)
+        Assert.Equal({"/srv/zalaczniki/filtr.pdf"}, Zalaczniki("TrA_DokId = 2 AND TrA_DokTyp = 901"))
+        Zapisz(9, 0, 0, Sub(f) f.Button_Atrybut_Usun1.PerformClick())
+        Assert.Empty(Zalaczniki("TrA_DokTyp = 902"))
+    End Sub
+
+    <Fact>
+    Public Sub Zapisz_bez_definicji_atrybutu_mowi_brak_atrybutu()
+        Rejestr_Zapisz("Kod atrybutu załącznika", "SKAN", False)
+        Module_JK_Licencja._Czy_Wersja_Demo = False
+        NaWatku(Sub() Okno_Glowne("4").Button_Zapisz.PerformClick())
+        Assert.Equal({"Brak atrybutu: SKAN"}, Komunikaty)
+    End Sub
+
+    <Fact>
+    Public Sub Zamknij_i_zamkniecie_okna_wracaja_do_wyboru_dokumentu()
+        Przy_Wyborze = Wybierz(2, 0, 0)
+        NaWatku(Sub()
+                    Dim f = Okno_Glowne("")
+                    f.Button_Zamknij.PerformClick()
+                    f.Close()
+                    Assert.Equal(3, Wybory)
+                    Assert.True(f.Visible)
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Konfiguracja_pokazuje_i_zapisuje_ustawienia_programu()
+        NaWatku(Sub()
+                    Dim f = Okno_Glowne("1")
+                    f.TSMI_Konfiguracja.PerformClick()
+                    Dim o = f._Form_Opcje
+                    Assert.True(o.Visible)
+                    Assert.Equal(3, o.ComboBox_Nazwa.Items.Count)
+                    o.ComboBox_Nazwa.SelectedIndex = 2
+                    Assert.Equal({"Tak", "Nie"}, o.ComboBox_Wartosc.Items.Cast(Of String))
+                    Assert.Equal("Tak", o.ComboBox_Wartosc.Text)
+                    o.ComboBox_Wartosc.SelectedIndex = 1
+                    o.Button_Zapisz.PerformClick()
+                End Sub)
+        Assert.Equal("Nie", Rejestr_Odczytaj("Pozwolić na obsługę dokumentów w buforze <Tak/Nie>"))
+    End Sub
+
 End Class
