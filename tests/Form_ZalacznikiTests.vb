@@ -23,6 +23,17 @@ Public Class Form_ZalacznikiTests
     End Sub
 
     <Fact>
+    Public Sub Kazdy_zalacznik_pozycji_stoi_w_swoim_polu()
+        Sql("INSERT INTO cdn.TraElemAtr (TrA_TrEId, TrA_DeAId, TrA_Kod, TrA_Wartosc) VALUES (1, 1, 'ZALACZNIK', '/srv/zalaczniki/drugi.pdf')")
+        NaWatku(Sub()
+                    Dim f = Okno_Glowne("1")
+                    Assert.Equal("/srv/zalaczniki/FS_1_2026_kabel.pdf", f.Label_Atrybut_Wartosc1.Text)
+                    Assert.Equal("/srv/zalaczniki/drugi.pdf", f.Label_Atrybut_Wartosc2.Text)
+                    Assert.True(f.Button_Atrybut_Usun2.Enabled)
+                End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Otwiera_pozycje_zlecenia_serwisowego()
         NaWatku(Sub()
                     Dim f = Okno_Glowne("SRS_T,1")
