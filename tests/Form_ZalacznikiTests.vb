@@ -89,6 +89,7 @@ Public Class Form_ZalacznikiTests
         Finally
             Dialog_Pliku = Nothing
             Environment.SetEnvironmentVariable("PATH", sciezka)
+            IO.Directory.Delete(katalog, True)
         End Try
     End Sub
 
