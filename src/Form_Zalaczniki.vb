@@ -189,8 +189,8 @@ Public Class Form_Zalaczniki
                 tablesql = tablesql & " SELECT     SrC_SrCId AS TrE_TrEID, 'U ' + CAST(SrC_Lp AS nvarchar(MAX)) AS Tre_lp, SrC_TwrKod AS Tre_twrkod, SrC_TwrNazwa AS tre_twrnazwa, " &
                 "SrC_IloscJM AS Tre_iloscjm, SrC_JM AS TrE_Jm, SrC_SrZId AS SrZId FROM CDN.SrsCzesci) "
                 tablesql = tablesql & " AS elem ON CDN.SrsZlecenia.SrZ_SrZId = elem.SrZId" &
-                              " INNER JOIN CDN.TraElemAtr ON elem.TrE_TrEID = CDN.TraElemAtr.TrA_DokId"
-                wheresql = "(CDN.TraElemAtr.TrA_DokTyp in (901,902) )  and ( TrE_TrEID = " & CInt(Parameters.Split(",")(1)) & ") "
+                              " LEFT OUTER JOIN CDN.TraElemAtr ON elem.TrE_TrEID = CDN.TraElemAtr.TrA_DokId AND CDN.TraElemAtr.TrA_DokTyp = " & If(Parameters.Split(",")(0) = "SRS_C", 901, 902)
+                wheresql = "(elem.Tre_lp LIKE '" & If(Parameters.Split(",")(0) = "SRS_C", "U", "T") & " %')  and ( TrE_TrEID = " & CInt(Parameters.Split(",")(1)) & ") "
                 dt_da = Tabela_Select(selectsql, tablesql, wheresql)
             Case Else
                 selectsql = "TrA_Kod,CDN.TraNag.TrN_Bufor AS Bufor, CDN.TraNag.TrN_NumerPelny AS NumerPelny, CDN.TraElem.TrE_TwrKod AS TwrKod, CDN.TraElem.TrE_TwrNazwa AS TwrNazwa, " &

@@ -43,6 +43,17 @@ Public Class Form_ZalacznikiTests
     End Sub
 
     <Fact>
+    Public Sub Czesc_zlecenia_bez_atrybutu_otwiera_sie_bez_zalacznika_czynnosci_o_tym_samym_id()
+        Sql("INSERT INTO cdn.SrsCzesci VALUES (1, 1, 2, 'OLEJ', 'Olej silnikowy', 1, 'l')")
+        NaWatku(Sub()
+                    Dim f = Okno_Glowne("SRS_C,1")
+                    Assert.Equal("Dokument : SRS/1/2026      pozycja : [OLEJ] - Olej silnikowy", f.Label_Dokument.Text)
+                    Assert.Equal("", f.Label_Atrybut1.Text & f.Label_Atrybut_Wartosc1.Text & f.Label_Atrybut_Wartosc2.Text)
+                    Assert.True(f.Button_Atrybut1.Enabled)
+                End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Pozycja_bez_zalacznika_otwiera_puste_pole_1()
         For Each p In {"2", "4", "SRS_C,2"}
             NaWatku(Sub()
