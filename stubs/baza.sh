@@ -28,4 +28,6 @@ for program in "${@:-JKZalaczniki}"; do
         -e "s|</values>|<value name=\"Baza - dostawca\" type=\"string\">Npgsql</value><value name=\"Baza - connection string\" type=\"string\">Host=localhost;Port=$port;Database=erp;Username=postgres</value></values>|" \
         "$reg/values.xml"
 done
+# Mono's file dialog falls back to the desktop folder, which Windows always has; without it, it refuses every file.
+mkdir -p "$HOME/Desktop"
 echo "stand-in database: localhost:$port/erp"
