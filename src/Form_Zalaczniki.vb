@@ -398,22 +398,22 @@ Public Class Form_Zalaczniki
     End Sub
 
     Private Sub Button_Atrybut_Pokaz1_Click(sender As System.Object, e As System.EventArgs) Handles Button_Atrybut_Pokaz1.Click
-        Call Shell("cmd /C " & Chr(34) & Label_Atrybut_Wartosc1.Text.Replace(Chr(34), "") & Chr(34), AppWinStyle.Hide, False, -1)
+        Call Process.Start("explorer", Chr(34) & Label_Atrybut_Wartosc1.Text.Replace(Chr(34), "") & Chr(34))
     End Sub
 
     Private Sub Button_Atrybut_Pokaz2_Click(sender As System.Object, e As System.EventArgs) Handles Button_Atrybut_Pokaz2.Click
-        Call Shell("cmd /C " & Chr(34) & Label_Atrybut_Wartosc2.Text.Replace(Chr(34), "") & Chr(34), AppWinStyle.Hide, False, -1)
+        Call Process.Start("explorer", Chr(34) & Label_Atrybut_Wartosc2.Text.Replace(Chr(34), "") & Chr(34))
     End Sub
 
     Private Sub Button_Atrybut_Pokaz3_Click(sender As System.Object, e As System.EventArgs) Handles Button_Atrybut_Pokaz3.Click
-        Call Shell("cmd /C " & Chr(34) & Label_Atrybut_Wartosc3.Text.Replace(Chr(34), "") & Chr(34), AppWinStyle.Hide, False, -1)
+        Call Process.Start("explorer", Chr(34) & Label_Atrybut_Wartosc3.Text.Replace(Chr(34), "") & Chr(34))
     End Sub
 
     Private Sub Button_Atrybut_Pokaz4_Click(sender As System.Object, e As System.EventArgs) Handles Button_Atrybut_Pokaz4.Click
-        Call Shell("cmd /C " & Chr(34) & Label_Atrybut_Wartosc4.Text.Replace(Chr(34), "") & Chr(34), AppWinStyle.Hide, False, -1)
+        Call Process.Start("explorer", Chr(34) & Label_Atrybut_Wartosc4.Text.Replace(Chr(34), "") & Chr(34))
     End Sub
 
     Private Sub Button_Atrybut_Pokaz5_Click(sender As System.Object, e As System.EventArgs) Handles Button_Atrybut_Pokaz5.Click
-        Call Shell("cmd /C " & Chr(34) & Label_Atrybut_Wartosc5.Text.Replace(Chr(34), "") & Chr(34), AppWinStyle.Hide, False, -1)
+        Call Process.Start("explorer", Chr(34) & Label_Atrybut_Wartosc5.Text.Replace(Chr(34), "") & Chr(34))
     End Sub
 End Class

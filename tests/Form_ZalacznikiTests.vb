@@ -72,13 +72,13 @@ Public Class Form_ZalacznikiTests
 
     <Fact>
     Public Sub Wybierz_Usun_i_Pokaz_zalacznik()
-        Dim katalog = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath, "jk_cmd_" & Guid.NewGuid.ToString("N"))).FullName
+        Dim katalog = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath, "jk_explorer_" & Guid.NewGuid.ToString("N"))).FullName
         Dim zapis = IO.Path.Combine(katalog, "wywolanie")
-        IO.File.WriteAllText(IO.Path.Combine(katalog, "cmd"), "#!/bin/sh" & vbLf & "echo ""$@"" > " & zapis & vbLf)
-        Shell("chmod +x " & IO.Path.Combine(katalog, "cmd"), AppWinStyle.Hide, True)
+        IO.File.WriteAllText(IO.Path.Combine(katalog, "explorer"), "#!/bin/sh" & vbLf & "echo ""$#:$1"" > " & zapis & vbLf)
+        Shell("chmod +x " & IO.Path.Combine(katalog, "explorer"), AppWinStyle.Hide, True)
         Dim sciezka = Environment.GetEnvironmentVariable("PATH")
         Environment.SetEnvironmentVariable("PATH", katalog & ":" & sciezka)
-        Plik = IO.Path.Combine(katalog, "skan.pdf")
+        Plik = IO.Path.Combine(katalog, "skan nr 1.pdf")
         IO.File.WriteAllText(Plik, "%PDF")
         Try
             NaWatku(Sub()
@@ -92,7 +92,7 @@ Public Class Form_ZalacznikiTests
                             If IO.File.Exists(zapis) Then Exit For
                             Threading.Thread.Sleep(50)
                         Next
-                        Assert.Equal("/C " & Plik, IO.File.ReadAllText(zapis).Trim)
+                        Assert.Equal("1:" & Plik, IO.File.ReadAllText(zapis).Trim)
                         f.Button_Atrybut_Usun1.PerformClick()
                         Assert.Equal("", f.Label_Atrybut1.Text & f.Label_Atrybut_Wartosc1.Text)
                         Assert.False(f.Button_Atrybut_Usun1.Enabled Or f.Button_Atrybut_Pokaz1.Enabled)
