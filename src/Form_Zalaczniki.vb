@@ -133,7 +133,7 @@ Public Class Form_Zalaczniki
                 Case "SRS_T"
                     select_SQL = "TrA_DokId = " & CInt(Parameters.Split(",")(1)) & " and TrA_DeAId = " & DeAId & " and TrA_DokTyp = 902 "
                 Case Else
-                    select_SQL = "TrA_TrEId = " & CInt(Parameters.Split(",")(0)) & " and TrA_DeAId = " & DeAId
+                    select_SQL = "TrA_TrEId = " & CInt(Parameters.Split(",").Last) & " and TrA_DeAId = " & DeAId
             End Select
 
             Dim sql As String = ""
@@ -196,7 +196,7 @@ Public Class Form_Zalaczniki
                 selectsql = "TrA_Kod,CDN.TraNag.TrN_Bufor AS Bufor, CDN.TraNag.TrN_NumerPelny AS NumerPelny, CDN.TraElem.TrE_TwrKod AS TwrKod, CDN.TraElem.TrE_TwrNazwa AS TwrNazwa, " &
                          " CDN.TraElemAtr.TrA_Kod AS Atr_Kod, CDN.TraElemAtr.TrA_Wartosc AS Atr_Wartosc, CDN.TraElem.TrE_TrEID"
                 tablesql = "CDN.TraElem INNER JOIN CDN.TraNag ON CDN.TraElem.TrE_TrNId = CDN.TraNag.TrN_TrNID LEFT OUTER JOIN CDN.TraElemAtr ON CDN.TraElem.TrE_TrEID = CDN.TraElemAtr.TrA_TrEId"
-                wheresql = " (CDN.TraElem.TrE_TrEID = " & CInt(Parameters.Split(",")(0)) & ")"
+                wheresql = " (CDN.TraElem.TrE_TrEID = " & CInt(Parameters.Split(",").Last) & ")"
                 dt_da = Tabela_Select(selectsql, tablesql, wheresql)
         End Select
 

@@ -12,14 +12,16 @@ Public Class Form_ZalacznikiTests
 
     <Fact>
     Public Sub Otwiera_pozycje_dokumentu_z_jej_zalacznikiem()
-        NaWatku(Sub()
-                    Dim f = Okno_Glowne("1")
-                    Assert.Equal("Dokument : FS/1/2026      pozycja : [KABEL] - Kabel miedziany 2m", f.Label_Dokument.Text)
-                    Assert.Equal("ZALACZNIK", f.Label_Atrybut1.Text)
-                    Assert.Equal("/srv/zalaczniki/FS_1_2026_kabel.pdf", f.Label_Atrybut_Wartosc1.Text)
-                    Assert.True(f.Button_Atrybut1.Enabled And f.Button_Atrybut_Usun1.Enabled And f.Button_Atrybut_Pokaz1.Enabled)
-                    Assert.False(f.Button_Atrybut2.Enabled)
-                End Sub)
+        For Each p In {"1", "FS,1"}
+            NaWatku(Sub()
+                        Dim f = Okno_Glowne(p)
+                        Assert.Equal("Dokument : FS/1/2026      pozycja : [KABEL] - Kabel miedziany 2m", f.Label_Dokument.Text)
+                        Assert.Equal("ZALACZNIK", f.Label_Atrybut1.Text)
+                        Assert.Equal("/srv/zalaczniki/FS_1_2026_kabel.pdf", f.Label_Atrybut_Wartosc1.Text)
+                        Assert.True(f.Button_Atrybut1.Enabled And f.Button_Atrybut_Usun1.Enabled And f.Button_Atrybut_Pokaz1.Enabled)
+                        Assert.False(f.Button_Atrybut2.Enabled)
+                    End Sub)
+        Next
     End Sub
 
     <Fact>
