@@ -172,6 +172,8 @@ Public Class Form_Zalaczniki
                 End
             Else
                 Parameters = Form_Wybor_Dokumentu_DokID
+            ' Okno wyboru zamknięte bez OK ma dać Cancel, a nie wynik poprzedniego wyboru.
+            Form_Wybor_Dokumentu.DialogResult = Windows.Forms.DialogResult.None
             End If
             Me.Show()
         End If
