@@ -137,16 +137,20 @@ Public Class Form_Zalaczniki
             End Select
 
             Dim sql As String = ""
-            If CType(Me.Label_Atrybut1.Tag, Boolean) Then
-                If Not Label_Atrybut_Wartosc1.Text.Trim = "" Then
-                    sql = sql & vbCrLf & "UPDATE CDN.TraElemAtr SET TrA_Wartosc = N'" & Label_Atrybut_Wartosc1.Text.Trim.Replace("'", "''") & "' WHERE " & select_SQL
-                Else
-                    oo(DeAId)
+            Dim Atrybuty() As Label = {Label_Atrybut1, Label_Atrybut2, Label_Atrybut3, Label_Atrybut4, Label_Atrybut5}
+            Dim Wartosci() As Label = {Label_Atrybut_Wartosc1, Label_Atrybut_Wartosc2, Label_Atrybut_Wartosc3, Label_Atrybut_Wartosc4, Label_Atrybut_Wartosc5}
+            For n As Integer = 0 To 4
+                If CType(Atrybuty(n).Tag, Boolean) Then
+                    If Not Wartosci(n).Text.Trim = "" Then
+                        sql = "UPDATE CDN.TraElemAtr SET TrA_Wartosc = N'" & Wartosci(n).Text.Trim.Replace("'", "''") & "' WHERE " & select_SQL & " and TrA_TrAId = @p0"
+                        Tabela_WykonajPolecenie_ExecuteReader(sql, False, 0, Wartosci(n).Tag)
+                    Else
+                        oo(DeAId, Atrybuty(n), Wartosci(n))
+                    End If
+                ElseIf (Not Wartosci(n).Text.Trim = "") And Atrybuty(n).Text = Kod_Atrybutu Then
+                    oo(DeAId, Atrybuty(n), Wartosci(n))
                 End If
-            ElseIf (Not Label_Atrybut_Wartosc1.Text.Trim = "") And Label_Atrybut1.Text = Kod_Atrybutu Then
-                oo(DeAId)
-            End If
-            If sql <> "" Then Tabela_WykonajPolecenie_ExecuteReader(sql, False, 0)
+            Next
 
             If _czy_sa_param Then
                 End
@@ -168,12 +172,12 @@ Public Class Form_Zalaczniki
     Private Sub Wywolaj_Dokument()
         If Not _czy_sa_param Then
             Me.Hide()
+            ' Okno wyboru zamknięte bez OK ma dać Cancel, a nie wynik poprzedniego wyboru.
+            Form_Wybor_Dokumentu.DialogResult = Windows.Forms.DialogResult.None
             If Form_Wybor_Dokumentu.ShowDialog() <> Windows.Forms.DialogResult.OK Then
                 End
             Else
                 Parameters = Form_Wybor_Dokumentu_DokID
-            ' Okno wyboru zamknięte bez OK ma dać Cancel, a nie wynik poprzedniego wyboru.
-            Form_Wybor_Dokumentu.DialogResult = Windows.Forms.DialogResult.None
             End If
             Me.Show()
         End If
@@ -183,7 +187,7 @@ Public Class Form_Zalaczniki
         Dim wheresql As String = ""
         Select Case Parameters.Split(",")(0)
             Case "SRS_C", "SRS_T"
-                selectsql = "TrA_Kod,CDN.SrsZlecenia.SrZ_Bufor AS Bufor, CDN.SrsZlecenia.SrZ_NumerPelny AS NumerPelny, elem.Tre_twrkod AS TwrKod, elem.tre_twrnazwa AS TwrNazwa,  CDN.TraElemAtr.TrA_Wartosc AS Atr_Wartosc, CDN.TraElemAtr.TrA_Kod AS Atr_Kod "
+                selectsql = "TrA_Kod,CDN.SrsZlecenia.SrZ_Bufor AS Bufor, CDN.SrsZlecenia.SrZ_NumerPelny AS NumerPelny, elem.Tre_twrkod AS TwrKod, elem.tre_twrnazwa AS TwrNazwa,  CDN.TraElemAtr.TrA_Wartosc AS Atr_Wartosc, CDN.TraElemAtr.TrA_Kod AS Atr_Kod, CDN.TraElemAtr.TrA_TrAId "
                 tablesql = " CDN.SrsZlecenia INNER JOIN "
                 tablesql = tablesql & " (SELECT     SrY_SrYId AS TrE_TrEID, 'T ' + CAST(SrY_Lp AS nvarchar(MAX)) AS Tre_lp, SrY_TwrKod AS Tre_twrkod, SrY_TwrNazwa AS tre_twrnazwa, " &
                 " SrY_IloscJM AS Tre_iloscjm, SrY_JM AS TrE_Jm, SrY_SrZId AS SrZId FROM CDN.SrsCzynnosci "
@@ -196,7 +200,7 @@ Public Class Form_Zalaczniki
                 dt_da = Tabela_Select(selectsql, tablesql, wheresql)
             Case Else
                 selectsql = "TrA_Kod,CDN.TraNag.TrN_Bufor AS Bufor, CDN.TraNag.TrN_NumerPelny AS NumerPelny, CDN.TraElem.TrE_TwrKod AS TwrKod, CDN.TraElem.TrE_TwrNazwa AS TwrNazwa, " &
-                         " CDN.TraElemAtr.TrA_Kod AS Atr_Kod, CDN.TraElemAtr.TrA_Wartosc AS Atr_Wartosc, CDN.TraElem.TrE_TrEID"
+                         " CDN.TraElemAtr.TrA_Kod AS Atr_Kod, CDN.TraElemAtr.TrA_Wartosc AS Atr_Wartosc, CDN.TraElem.TrE_TrEID, CDN.TraElemAtr.TrA_TrAId"
                 tablesql = "CDN.TraElem INNER JOIN CDN.TraNag ON CDN.TraElem.TrE_TrNId = CDN.TraNag.TrN_TrNID LEFT OUTER JOIN CDN.TraElemAtr ON CDN.TraElem.TrE_TrEID = CDN.TraElemAtr.TrA_TrEId"
                 wheresql = " (CDN.TraElem.TrE_TrEID = " & CInt(Parameters.Split(",").Last) & ")"
                 dt_da = Tabela_Select(selectsql, tablesql, wheresql)
@@ -275,6 +279,7 @@ Public Class Form_Zalaczniki
                 Case 0
                     Label_Atrybut1.Text = dt_da.Rows(i).Item("Atr_Kod")
                     Label_Atrybut_Wartosc1.Text = dt_da.Rows(i).Item("Atr_Wartosc")
+                    Label_Atrybut_Wartosc1.Tag = dt_da.Rows(i).Item("TrA_TrAId")
                     Button_Atrybut1.Enabled = Label_Atrybut1.Text = Kod_Atrybutu Or Label_Atrybut1.Text = ""
                     Button_Atrybut_Usun1.Enabled = Label_Atrybut1.Text = Kod_Atrybutu
                     Button_Atrybut_Pokaz1.Enabled = Label_Atrybut1.Text = Kod_Atrybutu
@@ -284,6 +289,7 @@ Public Class Form_Zalaczniki
                 Case 1
                     Label_Atrybut2.Text = dt_da.Rows(i).Item("Atr_Kod")
                     Label_Atrybut_Wartosc2.Text = dt_da.Rows(i).Item("Atr_Wartosc")
+                    Label_Atrybut_Wartosc2.Tag = dt_da.Rows(i).Item("TrA_TrAId")
                     Button_Atrybut2.Enabled = Label_Atrybut2.Text = Kod_Atrybutu Or Label_Atrybut2.Text = ""
                     Button_Atrybut_Usun2.Enabled = Label_Atrybut2.Text = Kod_Atrybutu
                     Button_Atrybut_Pokaz2.Enabled = Label_Atrybut2.Text = Kod_Atrybutu
@@ -293,6 +299,7 @@ Public Class Form_Zalaczniki
                 Case 2
                     Label_Atrybut3.Text = dt_da.Rows(i).Item("Atr_Kod")
                     Label_Atrybut_Wartosc3.Text = dt_da.Rows(i).Item("Atr_Wartosc")
+                    Label_Atrybut_Wartosc3.Tag = dt_da.Rows(i).Item("TrA_TrAId")
                     Button_Atrybut3.Enabled = Label_Atrybut3.Text = Kod_Atrybutu Or Label_Atrybut3.Text = ""
                     Button_Atrybut_Usun3.Enabled = Label_Atrybut3.Text = Kod_Atrybutu
                     Button_Atrybut_Pokaz3.Enabled = Label_Atrybut3.Text = Kod_Atrybutu
@@ -302,6 +309,7 @@ Public Class Form_Zalaczniki
                 Case 3
                     Label_Atrybut4.Text = dt_da.Rows(i).Item("Atr_Kod")
                     Label_Atrybut_Wartosc4.Text = dt_da.Rows(i).Item("Atr_Wartosc")
+                    Label_Atrybut_Wartosc4.Tag = dt_da.Rows(i).Item("TrA_TrAId")
                     Button_Atrybut4.Enabled = Label_Atrybut4.Text = Kod_Atrybutu Or Label_Atrybut4.Text = ""
                     Button_Atrybut_Usun4.Enabled = Label_Atrybut4.Text = Kod_Atrybutu
                     Button_Atrybut_Pokaz4.Enabled = Label_Atrybut4.Text = Kod_Atrybutu
@@ -311,6 +319,7 @@ Public Class Form_Zalaczniki
                 Case 4
                     Label_Atrybut5.Text = dt_da.Rows(i).Item("Atr_Kod")
                     Label_Atrybut_Wartosc5.Text = dt_da.Rows(i).Item("Atr_Wartosc")
+                    Label_Atrybut_Wartosc5.Tag = dt_da.Rows(i).Item("TrA_TrAId")
                     Button_Atrybut5.Enabled = Label_Atrybut5.Text = Kod_Atrybutu Or Label_Atrybut5.Text = ""
                     Button_Atrybut_Usun5.Enabled = Label_Atrybut5.Text = Kod_Atrybutu
                     Button_Atrybut_Pokaz5.Enabled = Label_Atrybut5.Text = Kod_Atrybutu
@@ -378,24 +387,24 @@ Public Class Form_Zalaczniki
     End Sub
 
     ''' <summary>
-    ''' Usuwa wiersz załącznika pozycji z CDN.TraElemAtr, gdy istniejący załącznik wyczyszczono
-    ''' (Label_Atrybut1.Tag = True), albo dopisuje wiersz z nowo wybranym załącznikiem.
+    ''' Usuwa wiersz załącznika pola z CDN.TraElemAtr (jego TrA_TrAId w Wartosc.Tag), gdy istniejący
+    ''' załącznik wyczyszczono (Atrybut.Tag = True), albo dopisuje wiersz z nowo wybranym załącznikiem.
     ''' </summary>
-    Private Sub oo(DeAId As Integer)
+    Private Sub oo(DeAId As Integer, Atrybut As Label, Wartosc As Label)
         Dim Id As Integer = CInt(Parameters.Split(",").Last)
         Dim DokTyp As Integer = 0
         Select Case Parameters.Split(",")(0)
             Case "SRS_C" : DokTyp = 901
             Case "SRS_T" : DokTyp = 902
         End Select
-        If CType(Label_Atrybut1.Tag, Boolean) And DokTyp = 0 Then
-            Tabela_WykonajPolecenie_ExecuteReader("DELETE FROM CDN.TraElemAtr WHERE TrA_TrEId = @p0 AND TrA_DeAId = @p1", False, 0, Id, DeAId)
-        ElseIf CType(Label_Atrybut1.Tag, Boolean) Then
-            Tabela_WykonajPolecenie_ExecuteReader("DELETE FROM CDN.TraElemAtr WHERE TrA_DokId = @p0 AND TrA_DeAId = @p1 AND TrA_DokTyp = @p2", False, 0, Id, DeAId, DokTyp)
+        If CType(Atrybut.Tag, Boolean) And DokTyp = 0 Then
+            Tabela_WykonajPolecenie_ExecuteReader("DELETE FROM CDN.TraElemAtr WHERE TrA_TrEId = @p0 AND TrA_DeAId = @p1 AND TrA_TrAId = @p2", False, 0, Id, DeAId, Wartosc.Tag)
+        ElseIf CType(Atrybut.Tag, Boolean) Then
+            Tabela_WykonajPolecenie_ExecuteReader("DELETE FROM CDN.TraElemAtr WHERE TrA_DokId = @p0 AND TrA_DeAId = @p1 AND TrA_DokTyp = @p2 AND TrA_TrAId = @p3", False, 0, Id, DeAId, DokTyp, Wartosc.Tag)
         ElseIf DokTyp = 0 Then
-            Tabela_WykonajPolecenie_ExecuteReader("INSERT INTO CDN.TraElemAtr (TrA_TrEId, TrA_DeAId, TrA_Kod, TrA_Wartosc) VALUES (@p0, @p1, @p2, @p3)", False, 0, Id, DeAId, Kod_Atrybutu, Label_Atrybut_Wartosc1.Text.Trim)
+            Tabela_WykonajPolecenie_ExecuteReader("INSERT INTO CDN.TraElemAtr (TrA_TrEId, TrA_DeAId, TrA_Kod, TrA_Wartosc) VALUES (@p0, @p1, @p2, @p3)", False, 0, Id, DeAId, Kod_Atrybutu, Wartosc.Text.Trim)
         Else
-            Tabela_WykonajPolecenie_ExecuteReader("INSERT INTO CDN.TraElemAtr (TrA_DokId, TrA_DokTyp, TrA_DeAId, TrA_Kod, TrA_Wartosc) VALUES (@p0, @p1, @p2, @p3, @p4)", False, 0, Id, DokTyp, DeAId, Kod_Atrybutu, Label_Atrybut_Wartosc1.Text.Trim)
+            Tabela_WykonajPolecenie_ExecuteReader("INSERT INTO CDN.TraElemAtr (TrA_DokId, TrA_DokTyp, TrA_DeAId, TrA_Kod, TrA_Wartosc) VALUES (@p0, @p1, @p2, @p3, @p4)", False, 0, Id, DokTyp, DeAId, Kod_Atrybutu, Wartosc.Text.Trim)
         End If
     End Sub
 

@@ -143,6 +143,15 @@ Public Class Form_ZalacznikiTests
         Zapisz(2, 0, 0, Sub(f) f.Button_Atrybut_Usun1.PerformClick())
         Assert.Empty(Zalaczniki("TrA_TrEId = 1"))
         Assert.Equal(5, Sql("SELECT * FROM cdn.TraElemAtr").Rows.Count)
+        ' Kilka załączników pozycji: każde pole zapisuje swój wiersz, pozostałe zostają.
+        Sql("INSERT INTO cdn.TraElemAtr (TrA_TrEId, TrA_DeAId, TrA_Kod, TrA_Wartosc) VALUES (1, 1, 'ZALACZNIK', '/srv/a.pdf'), (1, 1, 'ZALACZNIK', '/srv/b.pdf'), (1, 1, 'ZALACZNIK', '/srv/c.pdf')")
+        Dim zostaje As String = ""
+        Zapisz(2, 0, 0, Sub(f)
+                            f.Button_Atrybut_Usun1.PerformClick()
+                            f.Label_Atrybut_Wartosc2.Text = "/srv/zmieniony.pdf"
+                            zostaje = f.Label_Atrybut_Wartosc3.Text
+                        End Sub)
+        Assert.Equal({"/srv/zmieniony.pdf", zostaje}.OrderBy(Function(w) w), Zalaczniki("TrA_TrEId = 1").OrderBy(Function(w) w))
     End Sub
 
     <Fact>
