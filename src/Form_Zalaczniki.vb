@@ -145,10 +145,10 @@ Public Class Form_Zalaczniki
                         sql = "UPDATE CDN.TraElemAtr SET TrA_Wartosc = N'" & Wartosci(n).Text.Trim.Replace("'", "''") & "' WHERE " & select_SQL & " and TrA_TrAId = @p0"
                         Tabela_WykonajPolecenie_ExecuteReader(sql, False, 0, Wartosci(n).Tag)
                     Else
-                        oo(DeAId, Atrybuty(n), Wartosci(n))
+                        Usun_Lub_Dopisz_Zalacznik(DeAId, Atrybuty(n), Wartosci(n))
                     End If
                 ElseIf (Not Wartosci(n).Text.Trim = "") And Atrybuty(n).Text = Kod_Atrybutu Then
-                    oo(DeAId, Atrybuty(n), Wartosci(n))
+                    Usun_Lub_Dopisz_Zalacznik(DeAId, Atrybuty(n), Wartosci(n))
                 End If
             Next
 
@@ -390,7 +390,7 @@ Public Class Form_Zalaczniki
     ''' Usuwa wiersz załącznika pola z CDN.TraElemAtr (jego TrA_TrAId w Wartosc.Tag), gdy istniejący
     ''' załącznik wyczyszczono (Atrybut.Tag = True), albo dopisuje wiersz z nowo wybranym załącznikiem.
     ''' </summary>
-    Private Sub oo(DeAId As Integer, Atrybut As Label, Wartosc As Label)
+    Private Sub Usun_Lub_Dopisz_Zalacznik(DeAId As Integer, Atrybut As Label, Wartosc As Label)
         Dim Id As Integer = CInt(Parameters.Split(",").Last)
         Dim DokTyp As Integer = 0
         Select Case Parameters.Split(",")(0)
