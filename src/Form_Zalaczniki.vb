@@ -283,7 +283,7 @@ Public Class Form_Zalaczniki
                     Button_Atrybut1.Enabled = Label_Atrybut1.Text = Kod_Atrybutu Or Label_Atrybut1.Text = ""
                     Button_Atrybut_Usun1.Enabled = Label_Atrybut1.Text = Kod_Atrybutu
                     Button_Atrybut_Pokaz1.Enabled = Label_Atrybut1.Text = Kod_Atrybutu
-                    Label_Atrybut1.Tag = IIf(Label_Atrybut1.Text = Kod_Atrybutu, True, False)
+                    Label_Atrybut1.Tag = Label_Atrybut1.Text = Kod_Atrybutu
                     Label_Atrybut_Wartosc1.Enabled = Label_Atrybut1.Text = Kod_Atrybutu Or Label_Atrybut1.Text = ""
                     Label_Atrybut1.Enabled = Label_Atrybut1.Text = Kod_Atrybutu Or Label_Atrybut1.Text = ""
                 Case 1
@@ -293,7 +293,7 @@ Public Class Form_Zalaczniki
                     Button_Atrybut2.Enabled = Label_Atrybut2.Text = Kod_Atrybutu Or Label_Atrybut2.Text = ""
                     Button_Atrybut_Usun2.Enabled = Label_Atrybut2.Text = Kod_Atrybutu
                     Button_Atrybut_Pokaz2.Enabled = Label_Atrybut2.Text = Kod_Atrybutu
-                    Label_Atrybut2.Tag = IIf(Label_Atrybut2.Text = Kod_Atrybutu, True, False)
+                    Label_Atrybut2.Tag = Label_Atrybut2.Text = Kod_Atrybutu
                     Label_Atrybut_Wartosc2.Enabled = Label_Atrybut2.Text = Kod_Atrybutu Or Label_Atrybut2.Text = ""
                     Label_Atrybut2.Enabled = Label_Atrybut2.Text = Kod_Atrybutu Or Label_Atrybut2.Text = ""
                 Case 2
@@ -303,7 +303,7 @@ Public Class Form_Zalaczniki
                     Button_Atrybut3.Enabled = Label_Atrybut3.Text = Kod_Atrybutu Or Label_Atrybut3.Text = ""
                     Button_Atrybut_Usun3.Enabled = Label_Atrybut3.Text = Kod_Atrybutu
                     Button_Atrybut_Pokaz3.Enabled = Label_Atrybut3.Text = Kod_Atrybutu
-                    Label_Atrybut3.Tag = IIf(Label_Atrybut3.Text = Kod_Atrybutu, True, False)
+                    Label_Atrybut3.Tag = Label_Atrybut3.Text = Kod_Atrybutu
                     Label_Atrybut_Wartosc3.Enabled = Label_Atrybut3.Text = Kod_Atrybutu Or Label_Atrybut3.Text = ""
                     Label_Atrybut3.Enabled = Label_Atrybut3.Text = Kod_Atrybutu Or Label_Atrybut3.Text = ""
                 Case 3
@@ -313,7 +313,7 @@ Public Class Form_Zalaczniki
                     Button_Atrybut4.Enabled = Label_Atrybut4.Text = Kod_Atrybutu Or Label_Atrybut4.Text = ""
                     Button_Atrybut_Usun4.Enabled = Label_Atrybut4.Text = Kod_Atrybutu
                     Button_Atrybut_Pokaz4.Enabled = Label_Atrybut4.Text = Kod_Atrybutu
-                    Label_Atrybut4.Tag = IIf(Label_Atrybut4.Text = Kod_Atrybutu, True, False)
+                    Label_Atrybut4.Tag = Label_Atrybut4.Text = Kod_Atrybutu
                     Label_Atrybut_Wartosc4.Enabled = Label_Atrybut4.Text = Kod_Atrybutu Or Label_Atrybut4.Text = ""
                     Label_Atrybut4.Enabled = Label_Atrybut4.Text = Kod_Atrybutu Or Label_Atrybut4.Text = ""
                 Case 4
@@ -323,7 +323,7 @@ Public Class Form_Zalaczniki
                     Button_Atrybut5.Enabled = Label_Atrybut5.Text = Kod_Atrybutu Or Label_Atrybut5.Text = ""
                     Button_Atrybut_Usun5.Enabled = Label_Atrybut5.Text = Kod_Atrybutu
                     Button_Atrybut_Pokaz5.Enabled = Label_Atrybut5.Text = Kod_Atrybutu
-                    Label_Atrybut5.Tag = IIf(Label_Atrybut5.Text = Kod_Atrybutu, True, False)
+                    Label_Atrybut5.Tag = Label_Atrybut5.Text = Kod_Atrybutu
                     Label_Atrybut_Wartosc5.Enabled = Label_Atrybut5.Text = Kod_Atrybutu Or Label_Atrybut5.Text = ""
                     Label_Atrybut5.Enabled = Label_Atrybut5.Text = Kod_Atrybutu Or Label_Atrybut5.Text = ""
             End Select
@@ -362,7 +362,7 @@ Public Class Form_Zalaczniki
 
 
         Parameters = Command()
-        If Parameters.ToString.Trim = "" Then _czy_sa_param = False
+        If Parameters.Trim = "" Then _czy_sa_param = False
         Wywolaj_Dokument()
 
     End Sub
