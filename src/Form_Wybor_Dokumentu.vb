@@ -78,13 +78,13 @@ Public Class Form_Wybor_Dokumentu
         Dim _JK_Progress As New JK_Progress
         module_jk_progres.JK_Progres_Pokaz(Me, _JK_Progress)
 
-        Dim Zapytanie As String
-        Dim Polaczenie As String
-        Dim WynikInni As DataTable
+        Dim Zapytanie_Zlecenia As String
+        Dim Polaczenie_Zlecenia As String
+        Dim Wynik_Zlecenia As DataTable
 
-        Dim Zapytanie_pozycje As String
-        Dim Polaczenie_Pozycje As String
-        Dim WynikInni_pozycje As DataTable
+        Dim Zapytanie_Dokumenty As String
+        Dim Polaczenie_Dokumenty As String
+        Dim Wynik_Dokumenty As DataTable
 
         ' Only the first two characters are compared, so "SRS" is matched as "SR". If no prefix
         ' matches, Typ_dokumentu keeps its previous value.
@@ -116,17 +116,17 @@ Public Class Form_Wybor_Dokumentu
         End If
 
         If Typ_dokumentu <> -1 Then
-            Zapytanie_pozycje = "CDN.TraNag.TrN_TrNID, CDN.TraNag.TrN_NumerPelny, CDN.TraNag.TrN_DataWys, CDN.TraNag.TrN_PodNazwa1, CDN.TraNag.TrN_PodMiasto, CDN.TraNag.TrN_RazemNettoWal, CDN.TraNag.TrN_RazemBruttoWal, CDN.TraNag.TrN_Waluta, CDN.Magazyny.Mag_Symbol"
-            Polaczenie_Pozycje = "CDN.Magazyny INNER JOIN CDN.TraNag ON CDN.Magazyny.Mag_MagId = CDN.TraNag.TrN_MagZrdId"
-            WynikInni_pozycje = Tabela_Select(Zapytanie_pozycje, Polaczenie_Pozycje, "trn_TypDokumentu =" & Typ_dokumentu & " and TrN_MagZrdId=" & ComboBox_Magazyn.SelectedValue, "trn_trnid", False, 0)
-            DGV_Dokument.DataSource = WynikInni_pozycje
+            Zapytanie_Dokumenty = "CDN.TraNag.TrN_TrNID, CDN.TraNag.TrN_NumerPelny, CDN.TraNag.TrN_DataWys, CDN.TraNag.TrN_PodNazwa1, CDN.TraNag.TrN_PodMiasto, CDN.TraNag.TrN_RazemNettoWal, CDN.TraNag.TrN_RazemBruttoWal, CDN.TraNag.TrN_Waluta, CDN.Magazyny.Mag_Symbol"
+            Polaczenie_Dokumenty = "CDN.Magazyny INNER JOIN CDN.TraNag ON CDN.Magazyny.Mag_MagId = CDN.TraNag.TrN_MagZrdId"
+            Wynik_Dokumenty = Tabela_Select(Zapytanie_Dokumenty, Polaczenie_Dokumenty, "trn_TypDokumentu =" & Typ_dokumentu & " and TrN_MagZrdId=" & ComboBox_Magazyn.SelectedValue, "trn_trnid", False, 0)
+            DGV_Dokument.DataSource = Wynik_Dokumenty
         Else
             ' Service order columns are aliased to TrN_ names so the same grid columns bind to
             ' either result.
-            Zapytanie = "SrZ_SrZId as TrN_TrNID, SrZ_NumerPelny as TrN_NumerPelny, SrZ_DataDok as TrN_DataWys, SrZ_PodNazwa1 as TrN_PodNazwa1, SrZ_PodMiasto as TrN_PodMiasto, SrZ_WartoscNettoDoFA as TrN_RazemNettoWal, SrZ_WartoscBruttoDoFA as TrN_RazemBruttoWal, SrZ_Waluta as TrN_Waluta, CDN.Magazyny.Mag_Symbol"
-            Polaczenie = "CDN.SrsZlecenia INNER JOIN CDN.Magazyny ON CDN.SrsZlecenia.SrZ_MagId = CDN.Magazyny.Mag_MagId"
-            WynikInni = Tabela_Select(Zapytanie, Polaczenie, "SrZ_MagId=" & ComboBox_Magazyn.SelectedValue, "trn_trnid", False, 0)
-            DGV_Dokument.DataSource = WynikInni
+            Zapytanie_Zlecenia = "SrZ_SrZId as TrN_TrNID, SrZ_NumerPelny as TrN_NumerPelny, SrZ_DataDok as TrN_DataWys, SrZ_PodNazwa1 as TrN_PodNazwa1, SrZ_PodMiasto as TrN_PodMiasto, SrZ_WartoscNettoDoFA as TrN_RazemNettoWal, SrZ_WartoscBruttoDoFA as TrN_RazemBruttoWal, SrZ_Waluta as TrN_Waluta, CDN.Magazyny.Mag_Symbol"
+            Polaczenie_Zlecenia = "CDN.SrsZlecenia INNER JOIN CDN.Magazyny ON CDN.SrsZlecenia.SrZ_MagId = CDN.Magazyny.Mag_MagId"
+            Wynik_Zlecenia = Tabela_Select(Zapytanie_Zlecenia, Polaczenie_Zlecenia, "SrZ_MagId=" & ComboBox_Magazyn.SelectedValue, "trn_trnid", False, 0)
+            DGV_Dokument.DataSource = Wynik_Zlecenia
         End If
 
         ' With no row selected, the SelectionChanged handler empties the line grid, so a line from
