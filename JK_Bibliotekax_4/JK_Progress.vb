@@ -25,7 +25,7 @@ Public Module module_jk_progres
     End Sub
 
     Public Sub JK_Progres_Ukryj(Progress As JK_Progress)
-        Progress.Close()
+        Progress.Dispose()
     End Sub
 
 End Module
